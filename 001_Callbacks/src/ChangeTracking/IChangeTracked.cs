@@ -1,0 +1,11 @@
+/*
+ * Declares a contract for objects that raise Changed events and offer a MakeReadOnly call.
+ */
+namespace ChangeTracking
+{
+	interface IChangeTracked
+	{
+		event ChangeEventHandler Changed;
+		void MakeReadOnly();
+	}
+}
