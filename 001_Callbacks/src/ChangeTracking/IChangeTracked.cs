@@ -5,7 +5,7 @@ namespace ChangeTracking
 {
 	interface IChangeTracked
 	{
-		event ChangeEventHandler Changed;
+		event nGFXHJQpQGCDIF4vFT.MonitorChangedHandler Changed;
 		void MakeReadOnly();
 	}
 }

@@ -5,5 +5,5 @@ namespace nGFXHJQpQGCDIF4vFT
 	/// </summary>
 	/// <param name="sender"></param>
 	/// <param name="e"></param>
-	internal delegate void MonitorChangedHandler(object sender, ChangeEventArgs e);
+	internal delegate void MonitorChangedHandler(object sender, CollectionEvents.CollectionChangedArgs e);
 }
