@@ -2,10 +2,10 @@ using System;
 using System.ComponentModel;
 using System.Globalization;
 using Callbacks;
+using ChangeTracking;
 using CollectionEvents;
 using DeployLX.Licensing.v3;
 using LicenseValidation;
-using nGFXHJQpQGCDIF4vFT;
 using Resources2;
 using xQxWliweH3aEjBfTHsD;
 

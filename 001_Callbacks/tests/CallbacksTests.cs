@@ -1,9 +1,9 @@
 using System.ComponentModel;
 using Callbacks;
+using ChangeTracking;
 using CollectionEvents;
 using DeployLX.Licensing.v3;
 using LicenseValidation;
-using nGFXHJQpQGCDIF4vFT;
 using xQxWliweH3aEjBfTHsD;
 using Xunit;
 

@@ -5,7 +5,7 @@ namespace ChangeTracking
 {
 	interface IChangeTracked
 	{
-		event nGFXHJQpQGCDIF4vFT.MonitorChangedHandler Changed;
+		event MonitorChangedHandler Changed;
 		void MakeReadOnly();
 	}
 }

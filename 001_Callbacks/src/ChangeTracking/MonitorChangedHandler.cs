@@ -1,4 +1,4 @@
-namespace nGFXHJQpQGCDIF4vFT
+namespace ChangeTracking
 {
 	/// <summary>
 	/// Represents the method that will handle a Changed event.
