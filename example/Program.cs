@@ -7,7 +7,6 @@ using CollectionEvents;
 using DeployLX.Licensing.v3;
 using LicenseValidation;
 using Resources2;
-using xQxWliweH3aEjBfTHsD;
 
 namespace Example
 {

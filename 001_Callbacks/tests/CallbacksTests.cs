@@ -4,7 +4,6 @@ using ChangeTracking;
 using CollectionEvents;
 using DeployLX.Licensing.v3;
 using LicenseValidation;
-using xQxWliweH3aEjBfTHsD;
 using Xunit;
 
 namespace Callbacks.Tests

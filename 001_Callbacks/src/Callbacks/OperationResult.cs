@@ -1,4 +1,4 @@
-namespace xQxWliweH3aEjBfTHsD
+namespace Callbacks
 {
     /// <summary>
     /// The result handed to a ResultHandler.
