@@ -22,7 +22,7 @@ Friend Module LocalizedStrings
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.NoInlining)> _
         Get
             If Object.ReferenceEquals(resourceMan, Nothing) Then
-                Dim o As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager(Global.ResourceNames.hY0WhmxJK(0), GetType(LocalizedStrings).Assembly)
+                Dim o As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager(Global.ResourceNames.BaseName(0), GetType(LocalizedStrings).Assembly)
                 resourceMan = o
             End If
             Return resourceMan

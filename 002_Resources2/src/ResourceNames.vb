@@ -6,7 +6,7 @@ Namespace Global
         ''' <summary>
         ''' The base name of the embedded resource at index: its manifest resource name less ".resources".
         ''' </summary>
-        Friend Function hY0WhmxJK(index As Integer) As String
+        Friend Function BaseName(index As Integer) As String
             Dim name As String = GetType(ResourceNames).Assembly.GetManifestResourceNames()(index)
             Return name.Substring(0, name.Length - ".resources".Length)
         End Function
