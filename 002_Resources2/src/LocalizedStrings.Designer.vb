@@ -22,8 +22,7 @@ Friend Module LocalizedStrings
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.NoInlining)> _
         Get
             If Object.ReferenceEquals(resourceMan, Nothing) Then
-                Dim o As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager(Global.ResourceNames.BaseName(0), GetType(LocalizedStrings).Assembly)
-                resourceMan = o
+                resourceMan = New Global.System.Resources.ResourceManager(Global.ResourceNames.BaseName(0), GetType(LocalizedStrings).Assembly)
             End If
             Return resourceMan
         End Get
